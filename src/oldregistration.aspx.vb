@@ -5,6 +5,7 @@ Imports Cylaza.Mediware.CAS.Core
 
 Public Class OP_oldregistration
     Inherits System.Web.UI.Page
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Protected WithEvents ScriptManager1 As Global.System.Web.UI.ScriptManager
     Protected WithEvents divLoadMessage As Global.System.Web.UI.UpdateProgress
