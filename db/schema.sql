@@ -19,3 +19,16 @@ CREATE TABLE visit (
 INSERT INTO scheme VALUES ('GEN', 'General'), ('STF', 'Staff'), ('INS', 'Insurance');
 INSERT INTO patienttype VALUES ('01', 'General', 'GEN'), ('02', 'Staff', 'STF'), ('03', 'Insured', 'INS');
 INSERT INTO salutation VALUES ('01', 'Mr', 'M'), ('02', 'Mrs', 'F'), ('03', 'Ms', 'F'), ('04', 'Mx', 'T'), ('05', 'Dr', 'O');
+
+-- The masters that the screen's lookups offer: type is region, relation, occupation, religion,
+-- organisation, maritalstatus, customer or doctor.
+CREATE TABLE master (type text, code text, name text);
+INSERT INTO master VALUES
+    ('region', 'R01', 'North'), ('region', 'R02', 'South'), ('region', 'R03', 'East'), ('region', 'R04', 'West'),
+    ('relation', 'RE1', 'Father'), ('relation', 'RE2', 'Mother'), ('relation', 'RE3', 'Husband'), ('relation', 'RE4', 'Wife'),
+    ('occupation', 'OC1', 'Teacher'), ('occupation', 'OC2', 'Farmer'), ('occupation', 'OC3', 'Engineer'),
+    ('religion', 'RL1', 'Hindu'), ('religion', 'RL2', 'Christian'), ('religion', 'RL3', 'Muslim'),
+    ('organisation', 'OR1', 'Government'), ('organisation', 'OR2', 'Private'),
+    ('maritalstatus', 'MS1', 'Married'), ('maritalstatus', 'MS2', 'Single'),
+    ('customer', 'CU1', 'City Insurance'), ('customer', 'CU2', 'Metro Health'),
+    ('doctor', 'DO1', 'Dr Anand'), ('doctor', 'DO2', 'Dr Bindu'), ('doctor', 'DO3', 'Dr Chacko');
