@@ -7,6 +7,7 @@ site=$(cd "${1:-$here/../src}" && pwd)
 port=${2:-8080}
 fcgi=${3:-9000}
 run=$(mktemp -d)
+chmod 755 "$run"  # nginx's workers write request bodies under it
 sed -e "s|@PORT@|$port|; s|@FCGI@|$fcgi|; s|@RUN@|$run|" "$here/nginx.conf" > "$run/nginx.conf"
 fastcgi-mono-server4 /applications=/:"$site" /socket=tcp:127.0.0.1:"$fcgi" &
 nginx -c "$run/nginx.conf" &
