@@ -155,7 +155,7 @@ Public Class OP_oldregistration
 
                         For i = 0 To RptRegistration.Items.Count - 1
                             dr = dt.NewRow
-                            If CType(.Controls(RptRegistration.Controls.Count - 1).Controls(0).FindControl("lblfootslno"), HtmlGenericControl).InnerHtml <> intslno.ToString() Then
+                            If CType(.Controls(RptRegistration.Controls.Count - 1).Controls(0).FindControl("lblfootslno"), HtmlGenericControl).InnerHtml <> CType(.Items(i).FindControl("hidslno"), HtmlInputHidden).Value Then
                                 dr("Slno") = intslno
                                 dr("Doctor") = CType(.Items(i).FindControl("hidDoctor"), HtmlInputHidden).Value
                                 dr("DoCode") = CType(.Items(i).FindControl("hidDoCode"), HtmlInputHidden).Value
@@ -264,10 +264,10 @@ Public Class OP_oldregistration
         oldpatdto.PT_CODE = cmbPatientType.SelectedValue
         oldpatdto.PTC_TYPE = cmbPaymentType.SelectedValue
         oldpatdto.SA_CODE = cmbtitle.SelectedValue
-        oldpatdto.PTC_PTNAME = txtFirstName.Value.ToUpper.Replace("'", "''")
-        oldpatdto.PTC_LOADD1 = txtAdd1.Value.Replace("'", "''")
-        oldpatdto.PTC_LOADD2 = txtAdd3.Value.Replace("'", "''")
-        oldpatdto.PTC_LOADD3 = txtAdd4.Value.Replace("'", "''")
+        oldpatdto.PTC_PTNAME = txtFirstName.Value.ToUpper
+        oldpatdto.PTC_LOADD1 = txtAdd1.Value
+        oldpatdto.PTC_LOADD2 = txtAdd3.Value
+        oldpatdto.PTC_LOADD3 = txtAdd4.Value
         oldpatdto.RG_CODE = hidRegion.Value
         oldpatdto.PTC_SEX = cmbGender.SelectedValue
         oldpatdto.PTD_DOB = DOB
@@ -277,7 +277,7 @@ Public Class OP_oldregistration
         oldpatdto.RE_CODE = hidRelation.Value
         oldpatdto.OC_CODE = hidOccupation.Value
         oldpatdto.RL_CODE = hidReligion.Value
-        oldpatdto.PTC_RELATION = txtrelname.Value.Replace("'", "''")
+        oldpatdto.PTC_RELATION = txtrelname.Value
         oldpatdto.PTC_FILETYPE = cmbfileType.SelectedValue
         oldpatdto.PTD_RENW = renwldate
         oldpatdto.PTC_ENT = "O"
@@ -286,12 +286,12 @@ Public Class OP_oldregistration
         oldpatdto.PTC_KIOSKVIEW = "Y"
         oldpatdto.PTC_LOPIN = txtPincode.Value
         oldpatdto.PTC_LOPHONE = txtPhone.Value
-        oldpatdto.PTC_PRADD1 = txtoffAdd1.Value.Replace("'", "''")
-        oldpatdto.PTC_PRADD2 = txtoffAdd3.Value.Replace("'", "''")
-        oldpatdto.PTC_PRADD3 = txtoffAdd4.Value.Replace("'", "''")
+        oldpatdto.PTC_PRADD1 = txtoffAdd1.Value
+        oldpatdto.PTC_PRADD2 = txtoffAdd3.Value
+        oldpatdto.PTC_PRADD3 = txtoffAdd4.Value
         oldpatdto.OR_CODE = hidOrganisation.Value
-        oldpatdto.PTC_PRPIN = Text1.Value.Replace("'", "''")
-        oldpatdto.PTC_PRPHONE = Text2.Value.Replace("'", "''")
+        oldpatdto.PTC_PRPIN = Text1.Value
+        oldpatdto.PTC_PRPHONE = Text2.Value
         oldpatdto.PTC_EMAIL = txtEmail.Value
         oldpatdto.PTC_MOBILE = txtmobPhone.Value
         oldpatdto.MS_CODE = hidMaritalStatus.Value
@@ -303,8 +303,8 @@ Public Class OP_oldregistration
             With RptRegistration
                 For i As Integer = 1 To RptRegistration.Items.Count
                     Dim actfeedto As New ActfeeDTO()
-                    _genfun.ConvertToDate(CType(.Items(0).FindControl("hidfeedate"), HtmlInputHidden).Value, vstdate, "dd/MM/yyyy")
-                    actfeedto.DO_CODE = CType(.Items(0).FindControl("hidDoCode"), HtmlInputHidden).Value
+                    _genfun.ConvertToDate(CType(.Items(i - 1).FindControl("hidfeedate"), HtmlInputHidden).Value, vstdate, "dd/MM/yyyy")
+                    actfeedto.DO_CODE = CType(.Items(i - 1).FindControl("hidDoCode"), HtmlInputHidden).Value
                     actfeedto.ATN_VISITS = RptRegistration.Items.Count
                     actfeedto.VSD_DATE = vstdate
                     actfeedto.VSC_SLNO = i.ToString.PadLeft(10, "0"c)
