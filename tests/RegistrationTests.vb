@@ -74,4 +74,12 @@ Public Class RegistrationTests
         Assert.Contains("ShowError('Warning','Cannot save.Something went wrong');", page.Html)
         Assert.Equal("ANN LEE", Site.Query("SELECT string_agg(ptc_ptname, ',') FROM patient WHERE pt_no = '0000005001'"))
     End Sub
+
+    <Fact>
+    Public Sub LookupAnswersTheMatchingEntriesOfAMasterAndNothingForAnUnknownType()
+        Using http As New System.Net.Http.HttpClient()
+            Assert.Equal("[{""code"":""RL1"",""name"":""Hindu""}]", http.GetStringAsync(Site.Url & "/OP/lookup.ashx?type=religion&term=hin").Result)
+            Assert.Equal("[]", http.GetStringAsync(Site.Url & "/OP/lookup.ashx?type=patient&term=hin").Result)
+        End Using
+    End Sub
 End Class
