@@ -13,7 +13,7 @@ Public Class Site
     Private ReadOnly server As Process
 
     Public Sub New()
-        Psql("postgres", "DROP DATABASE IF EXISTS oldregistration_test")
+        Psql("postgres", "DROP DATABASE IF EXISTS oldregistration_test WITH (FORCE)")
         Psql("postgres", "CREATE DATABASE oldregistration_test")
         Psql("oldregistration_test", File.ReadAllText(Path.Combine(Root, "db", "schema.sql")))
         Dim folder As String = Directory.CreateTempSubdirectory("oldregistration").FullName
