@@ -122,12 +122,21 @@ Public Class BrowserTests
         PickFromLookup("[id$=_txtDoctor]", "Dr B", "Dr Bindu")
         PickDate("[id$=_txtfeedate]", New Date(2021, 3, 9))
         Field("[id$=_imgAdd]").Click()
-        WaitFor("[id$=_hidDoCode_0]", "DO2")
+        WaitFor("[id$=ctl01_hidDoCode]", "DO2")
+        PickFromLookup("[id$=_txtDoctor]", "Dr C", "Dr Chacko")
+        PickDate("[id$=_txtfeedate]", New Date(2021, 4, 1))
+        Field("[id$=_imgAdd]").Click()
+        WaitFor("[id$=ctl02_hidDoCode]", "DO3")
+        Field("[id$=ctl02_imgDelete]").Click()
+        wait.Until(Function(d) d.FindElements(By.CssSelector("[id$=_hidDoCode]")).Count = 1)
 
         Field("#btnRegistration").Click()
         Assert.Equal("Info: Saved Successfully", AcceptAlert())
         Assert.Equal("RANI|F|1990-05-17|RL1|R02|R|CU2", Site.Query("SELECT ptc_ptname, ptc_sex, ptd_dob, rl_code, rg_code, ptc_type, cu_code FROM patient WHERE pt_no = '0000007001'"))
         Assert.Equal("DO2|2021-03-09", Site.Query("SELECT do_code, vsd_date FROM visit WHERE pt_no = '0000007001'"))
+        'The reload after Save opens an empty screen for the next patient.
+        WaitFor("#txtPatientID", "")
+        Assert.Empty(driver.FindElements(By.CssSelector("[id$=_hidDoCode]")))
         Assert.Empty(ScriptErrors())
     End Sub
 
