@@ -389,6 +389,9 @@ Public Class OP_oldregistration
             If tblPatientDetails.Rows.Count > 0 Then
                 txtschemval.Value = IIf(IsDBNull(tblPatientDetails.Rows(0).Item("Scc_Desc")), "", tblPatientDetails.Rows(0).Item("Scc_Desc").ToString)
                 hdnschemecode.Value = IIf(IsDBNull(tblPatientDetails.Rows(0).Item("Sc_Code")), "", tblPatientDetails.Rows(0).Item("Sc_Code").ToString)
+            Else
+                txtschemval.Value = ""
+                hdnschemecode.Value = ""
             End If
 
 
