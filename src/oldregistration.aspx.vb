@@ -91,8 +91,7 @@ Public Class OP_oldregistration
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
-            Dim genfun As New GenFunction
-            genfun.CheckSession()
+            _genfun.CheckSession()
 
             hfmhcode.Value = Session("HoCode").ToString()
             hfoucode.Value = Session("OpCounter").ToString()
@@ -140,8 +139,6 @@ Public Class OP_oldregistration
             Dim dr As DataRow
             Dim i As Integer
             Dim intslno As Integer = 1
-            Dim sno As Integer = 0
-            Dim genFun As New GenFunction
             dt.Columns.Add("Slno")
             dt.Columns.Add("Doctor")
             dt.Columns.Add("DoCode")
@@ -215,9 +212,7 @@ Public Class OP_oldregistration
                 Case "DeleteRow"
                     With RptRegistration
                         dt.Clear()
-                        Dim slno As String
                         For i = 0 To RptRegistration.Items.Count - 1
-                            slno = CType(.Items(i).FindControl("hidslno"), HtmlInputHidden).Value
                             If e.CommandArgument <> CType(.Items(i).FindControl("hidslno"), HtmlInputHidden).Value Then
                                 dr = dt.NewRow
                                 dr("Slno") = intslno
@@ -246,8 +241,7 @@ Public Class OP_oldregistration
             End Select
             RunScript("chkmailfunc();")
         Catch ex As Exception
-            Dim _genfunc As New GenFunction
-            _genfunc.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
     Private Sub RunScript(ByVal Script As String, Optional ByVal addScriptTag As Boolean = False)
@@ -366,8 +360,7 @@ Public Class OP_oldregistration
             cmbGender.SelectedValue = strSex
             txtFirstName.Focus()
         Catch ex As Exception
-            Dim _genfunc As New GenFunction
-            _genfunc.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
 
